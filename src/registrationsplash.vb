@@ -1,0 +1,7 @@
+Public NotInheritable Class registrationsplash
+
+    Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
+        Me.Close()
+    End Sub
+
+End Class
