@@ -151,6 +151,7 @@ Partial Public Class Main1
             ' strfilename keeps whatever value it had before.
             For Each objitem In colproducts
                 strfilename = objitem.identifyingnumber
+                strshortfilename = strfilename
             Next
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Default

@@ -128,6 +128,7 @@ Partial Public Class Main1
         ' Cleared first, so a transform list from an earlier pass is not kept after the box is
         ' unchecked or emptied.
         strtransforms = Nothing
+        strshorttransforms = Nothing
         If DataTransform.Rows.Count > 0 And chktransform.Checked = True Then
             counter = -1
             strtransforms = Chr(34)
@@ -728,7 +729,7 @@ Partial Public Class Main1
         If RadioRepair.Checked = True Then
             Me.pnldisplay.BringToFront()
             Me.pnldisplay.Visible = True
-            Me.Pnlrestart.Visible = False
+            Me.PnlProperty.Visible = False
         End If
         If RadioUninstall.Checked = True And msi = True Then
             Me.pnldisplay.BringToFront()

@@ -296,8 +296,8 @@ Partial Public Class Main1
             Btnbrowse3.Enabled = False
             txtupdate.Enabled = False
             Dataupdate.Enabled = False
-            ' With the box cleared, Next is always allowed, and btnnext10 then builds no update
-            ' list.
+            ' With the box cleared, Next is always allowed, and btnnext10 then applies the chosen
+            ' patch alone.
             btnnext10.Enabled = True
             btnupdateadd.Enabled = False
             btnupdateremove.Enabled = False
@@ -441,12 +441,13 @@ Partial Public Class Main1
     End Sub
 
     ''' <summary>
-    ''' strupdates and strshortupdates are reset first, so both stay Nothing unless the box is
-    ''' checked and the list has rows. Otherwise they would carry values from an earlier pass.
+    ''' strupdates and strshortupdates are reset first to the chosen patch alone, and hold the
+    ''' full list only when the box is checked and the list has rows. Otherwise they would carry
+    ''' values from an earlier pass.
     ''' </summary>
     Private Sub btnnext10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnnext10.Click
-        strupdates = Nothing
-        strshortupdates = Nothing
+        strupdates = strfilename
+        strshortupdates = strshortfilename
         If Dataupdate.Rows.Count > 0 And chkadditionalupdates.Checked = True Then
             ' The list begins with the main file from txtfilename, followed by each listed update
             ' in grid order. Duplicates are kept.
