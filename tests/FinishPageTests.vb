@@ -53,13 +53,16 @@ Public Class FinishPageTests
             Click(form.BtnNext)
             form.chktransform.Checked = True
             form.txttransform.Text = "C:\t\a.mst"
-            Click(form.BtnAdd, form.BtnNext2, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnAdd, form.BtnNext2)
+            ToFinish(form)
             form.chkremovefilepaths.Checked = True
             Assert.Equal("msiexec /i ""app.msi"" TRANSFORMS=""a.mst"" /norestart /qn", form.richcommand.Text)
             ' A second pass with the transform removed leaves no TRANSFORMS in either form.
-            Click(form.btnback12, form.Btnback7, form.BtnBack3, form.btnBack5, form.BtnBack4, form.BtnRemove)
+            BackPastLogging(form)
+            Click(form.BtnRemove)
             form.chktransform.Checked = False
-            Click(form.BtnNext2, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext2)
+            ToFinish(form)
             Assert.Equal("msiexec /i ""C:\pkgs\app.msi"" /norestart /qn", form.richcommand.Text)
             form.chkremovefilepaths.Checked = True
             Assert.Equal("msiexec /i ""app.msi"" /norestart /qn", form.richcommand.Text)

@@ -45,7 +45,8 @@ Public Class HostProgramTests
     Public Sub RunHandsTheCommandToMsiexec()
         Using form As Main1 = Start()
             form.txtfilename.Text = "C:\My Packages\setup.msi"
-            Click(form.BtnNext, form.BtnNext2, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext, form.BtnNext2)
+            ToFinish(form)
             Assert.Equal("msiexec /i ""C:\My Packages\setup.msi"" /norestart /qn", form.richcommand.Text)
             ' Run is enabled only for a registered copy: the test enables it itself.
             form.BtnRun.Enabled = True

@@ -24,7 +24,8 @@ Public Class StartTests
             form.RadioUse.PerformClick()
             form.ComboProducts.Text = caption
             Assert.True(form.RadioUninstall.Checked)
-            Click(form.BtnNext, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext)
+            ToFinish(form)
             Assert.Equal("msiexec /x " & identifyingNumber & " /norestart /qn", form.richcommand.Text)
         End Using
     End Sub

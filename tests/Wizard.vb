@@ -70,4 +70,15 @@ Friend Module Wizard
         Next
     End Sub
 
+    ''' <summary>From the logging page through restart, display and properties to the finish
+    ''' page.</summary>
+    Sub ToFinish(ByVal form As Main1)
+        Click(form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+    End Sub
+
+    ''' <summary>From the finish page back through the logging page to the page before it.</summary>
+    Sub BackPastLogging(ByVal form As Main1)
+        Click(form.btnback12, form.Btnback7, form.BtnBack3, form.btnBack5, form.BtnBack4)
+    End Sub
+
 End Module

@@ -100,7 +100,8 @@ Public Class WizardJobTests
             Click(form.BtnNext)
             form.chkrepaircache.Checked = True
             form.chkrepairallfiles.Checked = True
-            Click(form.btnnext6, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.btnnext6)
+            ToFinish(form)
             Assert.Equal("msiexec /fvasmu ""C:\pkgs\app.msi"" /norestart /qn", form.richcommand.Text)
         End Using
     End Sub
@@ -112,7 +113,8 @@ Public Class WizardJobTests
             form.RadioUse.PerformClick()
             form.ComboProducts.Text = "Sample Media Player"
             form.RadioRepair.Checked = True
-            Click(form.BtnNext, form.btnnext6, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext, form.btnnext6)
+            ToFinish(form)
             form.chkremovefilepaths.Checked = True
             Assert.Equal("msiexec /fosmu {A7D41B90-2C5E-4F38-B6A1-0E9C3D72F845} /norestart /qn", form.richcommand.Text)
         End Using
@@ -123,7 +125,8 @@ Public Class WizardJobTests
         Using form As Main1 = Start()
             form.txtfilename.Text = Package
             form.RadioUninstall.Checked = True
-            Click(form.BtnNext, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext)
+            ToFinish(form)
             Assert.Equal("msiexec /x ""C:\pkgs\app.msi"" /norestart /qn", form.richcommand.Text)
         End Using
     End Sub
@@ -141,11 +144,13 @@ Public Class WizardJobTests
             Click(form.BtnAdd, form.BtnNext2)
             form.Chkdefaultlang.Checked = False
             form.combolang.Text = "German"
-            Click(form.BtnNext8, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext8)
+            ToFinish(form)
             Assert.Equal("msiexec /ju ""C:\pkgs\app.msi"" /t ""C:\t\a.mst"" /g 1031 /norestart /qn", form.richcommand.Text)
-            Click(form.btnback12, form.Btnback7, form.BtnBack3, form.btnBack5, form.BtnBack4)
+            BackPastLogging(form)
             form.Chkdefaultlang.Checked = True
-            Click(form.BtnNext8, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext8)
+            ToFinish(form)
             Assert.Equal("msiexec /ju ""C:\pkgs\app.msi"" /t ""C:\t\a.mst"" /norestart /qn", form.richcommand.Text)
         End Using
     End Sub
@@ -154,14 +159,16 @@ Public Class WizardJobTests
     Public Sub UpdateWithAndWithoutAdditionalUpdates()
         Using form As Main1 = Start()
             form.txtfilename.Text = "C:\p\fix.msp"
-            Click(form.BtnNext, form.btnnext10, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext, form.btnnext10)
+            ToFinish(form)
             Assert.Equal("msiexec /update ""C:\p\fix.msp"" /norestart /qn", form.richcommand.Text)
             form.chkremovefilepaths.Checked = True
             Assert.Equal("msiexec /update ""fix.msp"" /norestart /qn", form.richcommand.Text)
-            Click(form.btnback12, form.Btnback7, form.BtnBack3, form.btnBack5, form.BtnBack4)
+            BackPastLogging(form)
             form.chkadditionalupdates.Checked = True
             form.txtupdate.Text = "C:\p\more.msp"
-            Click(form.btnupdateadd, form.btnnext10, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.btnupdateadd, form.btnnext10)
+            ToFinish(form)
             Assert.Equal("msiexec /update ""C:\p\fix.msp;C:\p\more.msp"" /norestart /qn", form.richcommand.Text)
         End Using
     End Sub
@@ -173,7 +180,8 @@ Public Class WizardJobTests
             form.RadioUninstall.Checked = True
             Click(form.BtnNext)
             form.txtoriginalmsi.Text = Package
-            Click(form.BtnNext11, form.BtnNext4, form.BtnNext5, form.Btnnext3, form.btnnext7)
+            Click(form.BtnNext11)
+            ToFinish(form)
             Assert.Equal("msiexec /uninstall ""C:\p\fix.msp"" /package ""C:\pkgs\app.msi"" /norestart /qn", form.richcommand.Text)
         End Using
     End Sub
