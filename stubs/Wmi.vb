@@ -19,7 +19,7 @@ Namespace Windows_Installer_Command_Builder
 
     Public Class SWbemServices
         Private Shared ReadOnly Query As New Regex(
-            "^\s*select\s+(?<props>[\w\s,*]+?)\s+from\s+(?<class>\w+)" &
+            "^\s*select\s+(?<props>[\w\s,]+?)\s+from\s+(?<class>\w+)" &
             "(?:\s+where\s+(?<prop>\w+)\s*=\s*'(?<value>(?:[^'\\]|\\.)*)')?\s*$",
             RegexOptions.IgnoreCase)
 
@@ -65,7 +65,7 @@ Namespace Windows_Installer_Command_Builder
         End Sub
 
         Friend Shared Function PropertyName(ByVal name As String) As String
-            For Each known As String In {"*", "Caption", "IdentifyingNumber"}
+            For Each known As String In {"Caption", "IdentifyingNumber"}
                 If known.Equals(name, StringComparison.OrdinalIgnoreCase) Then Return known
             Next
             Throw New ArgumentException("Invalid property: " & name)
@@ -76,7 +76,6 @@ Namespace Windows_Installer_Command_Builder
         End Function
 
         Friend Function OnlyWith(ByVal selected As List(Of String)) As Win32_Product
-            If selected.Contains("*") Then Return Me
             Return New Win32_Product(If(selected.Contains("Caption"), Caption, Nothing),
                                      If(selected.Contains("IdentifyingNumber"), IdentifyingNumber, Nothing))
         End Function
