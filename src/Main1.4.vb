@@ -53,8 +53,8 @@ Partial Public Class Main1
             strTempVar = objitem.caption
             ComboProducts.Items.Add(strTempVar)
         Next
-        ' The first product found is preselected.
-        ComboProducts.Text = ComboProducts.Items.Item(0)
+        ' The first product found is preselected, when one is found.
+        If ComboProducts.Items.Count > 0 Then ComboProducts.Text = ComboProducts.Items.Item(0)
     End Sub
 
     Private Sub chktransform_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chktransform.CheckedChanged

@@ -572,7 +572,8 @@ Partial Public Class Main1
             Dim sum As Object
             Dim rec As Object
             Dim view As Object
-            If oFileInfo.Exists Then
+            ' A patch has no Property table, so only an .msi package (Main1.msi) is read.
+            If oFileInfo.Exists And Main1.msi Then
                 InstallationPropertyToolStripMenuItem.Enabled = True
                 msi = CreateObject("WindowsInstaller.Installer")
                 ' Mode 0 opens the database read-only, so reading the Property table never changes

@@ -55,4 +55,15 @@ Public Class PropertyMenuTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PatchLeavesTheMenuDisabled()
+        Dim patch As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".msp")
+        File.WriteAllText(patch, "")
+        Using form As Main1 = Start()
+            form.txtfilename.Text = patch
+            Click(form.BtnNext, form.btnnext10, form.BtnNext4, form.BtnNext5, form.Btnnext3)
+            Assert.False(form.InstallationPropertyToolStripMenuItem.Enabled)
+        End Using
+    End Sub
+
 End Class

@@ -16,6 +16,22 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub StartsWithNoInstalledProducts()
+        Dim dataFile As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "products.txt")
+        Dim products() As String = System.IO.File.ReadAllLines(dataFile)
+        System.IO.File.WriteAllText(dataFile, "")
+        Try
+            Using form As Main1 = Start()
+                Assert.Empty(form.ComboProducts.Items)
+                Assert.False(form.Pnltransform.Visible)
+                Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(open) TypeOf open Is SplashScreen1)
+            End Using
+        Finally
+            System.IO.File.WriteAllLines(dataFile, products)
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("Sample Media Player", "{A7D41B90-2C5E-4F38-B6A1-0E9C3D72F845}")>
     <InlineData("O'Brien\Tools Utility", "{5C8E2F47-91A3-4D6B-8E05-B2F7A14C9D30}")>
