@@ -147,8 +147,10 @@ Partial Public Class Main1
             ' are not doubled again. For example, O'Brien\Tool becomes O\'Brien\\Tool inside the
             ' WQL string literal.
             colproducts = objWMIService.ExecQuery("Select identifyingnumber from Win32_Product where caption = '" & ComboProducts.Text.Replace("\", "\\").Replace("'", "\'") & "'")
-            ' If several products share the caption, the last match wins. If none match,
-            ' strfilename keeps whatever value it had before.
+            ' If several products share the caption, the last match wins. If none match, the
+            ' command has no product rather than one chosen earlier.
+            strfilename = ""
+            strshortfilename = ""
             For Each objitem In colproducts
                 strfilename = objitem.identifyingnumber
                 strshortfilename = strfilename

@@ -81,8 +81,8 @@ Partial Public Class Main1
 
     Private Sub BtnBrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse2.Click
         Try
-        Catch ex As Exception
             Me.DlgTransform.InitialDirectory = DlgOpen.InitialDirectory
+        Catch ex As Exception
         End Try
         If DlgTransform.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim temp As String

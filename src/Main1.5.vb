@@ -553,10 +553,9 @@ Partial Public Class Main1
     End Sub
 
     Private Sub richcommand_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles richcommand.TextChanged
-        ' A command of exactly 255 characters falls into the "more than 255" message.
-        If richcommand.Text.Length < 255 Then
+        If richcommand.Text.Length <= 255 Then
             lblwarning.ForeColor = Color.Black
-            lblwarning.Text = "Your command has less than 255 characters and will work with most deployment systems"
+            lblwarning.Text = "Your command has 255 characters or less and will work with most deployment systems"
         Else
             lblwarning.ForeColor = Color.DarkRed
             lblwarning.Text = "Your command has more than 255 characters and may not work with some deployment systems"
@@ -596,6 +595,7 @@ Partial Public Class Main1
                         Exit Do
                     End Try
                 Loop
+                view.Close()
             Else
                 InstallationPropertyToolStripMenuItem.Enabled = False
             End If

@@ -85,6 +85,7 @@ Partial Public Class Main1
             ' Fetch returns Nothing when the package has no such property. Reading stringdata then
             ' throws, and the Catch leaves the value cell empty.
             ExRecord = ExView.fetch()
+            ExView.Close()
             Propertytable.Item(1, Propertytable.Rows.Count() - 1).Value = ExRecord.stringdata(1)
         Catch ex As Exception
         End Try

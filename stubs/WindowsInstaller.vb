@@ -68,6 +68,11 @@ Namespace WindowsInstaller
             Return If(rows.Count = 0, Nothing, rows.Dequeue())
         End Function
 
+        ''' <summary>Drops the rows not yet fetched.</summary>
+        Public Sub Close()
+            rows.Clear()
+        End Sub
+
         Private Shared Function ColumnIndex(ByVal names() As String, ByVal column As String) As Integer
             Dim index As Integer = Array.IndexOf(names, column.Trim().Trim("`"c))
             If index < 0 Then Throw New COMException("Execute: no column " & column)

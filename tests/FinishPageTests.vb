@@ -72,13 +72,13 @@ Public Class FinishPageTests
     <Fact>
     Public Sub WarningSwitchesAt255Characters()
         Using form As Main1 = Start()
-            ' "msiexec /y " and the quoted path make 255 characters.
-            form.txtfilename.Text = "C:\" & New String("d"c, 233) & "\m.dll"
+            ' "msiexec /y " and the quoted path make 256 characters.
+            form.txtfilename.Text = "C:\" & New String("d"c, 234) & "\m.dll"
             Click(form.BtnNext)
-            Assert.Equal(255, form.richcommand.Text.Length)
+            Assert.Equal(256, form.richcommand.Text.Length)
             Assert.Equal("Your command has more than 255 characters and may not work with some deployment systems", form.lblwarning.Text)
             form.chkremovefilepaths.Checked = True
-            Assert.Equal("Your command has less than 255 characters and will work with most deployment systems", form.lblwarning.Text)
+            Assert.Equal("Your command has 255 characters or less and will work with most deployment systems", form.lblwarning.Text)
         End Using
     End Sub
 
