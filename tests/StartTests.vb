@@ -1,3 +1,4 @@
+Imports System.IO
 Imports Windows_Installer_Command_Builder
 
 Public Class StartTests
@@ -18,9 +19,9 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartsWithNoInstalledProducts()
-        Dim dataFile As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "products.txt")
-        Dim products() As String = System.IO.File.ReadAllLines(dataFile)
-        System.IO.File.WriteAllText(dataFile, "")
+        Dim dataFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "products.txt")
+        Dim products() As String = File.ReadAllLines(dataFile)
+        File.WriteAllText(dataFile, "")
         Try
             Using form As Main1 = Start()
                 Assert.Empty(form.ComboProducts.Items)
@@ -28,7 +29,7 @@ Public Class StartTests
                 Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(open) TypeOf open Is SplashScreen1)
             End Using
         Finally
-            System.IO.File.WriteAllLines(dataFile, products)
+            File.WriteAllLines(dataFile, products)
         End Try
     End Sub
 
