@@ -24,7 +24,7 @@ Partial Class Main1
     Friend WithEvents txttransform As System.Windows.Forms.TextBox
     Friend WithEvents chktransform As System.Windows.Forms.CheckBox
     Friend WithEvents BtnBrowse2 As System.Windows.Forms.Button
-    Friend WithEvents MenuAbout As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuMain As System.Windows.Forms.MenuStrip
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BtnNext2 As System.Windows.Forms.Button
     Friend WithEvents BtnBack2 As System.Windows.Forms.Button

@@ -41,7 +41,7 @@ Partial Public Class Main1
         Me.txttransform = New System.Windows.Forms.TextBox
         Me.chktransform = New System.Windows.Forms.CheckBox
         Me.DlgTransform = New System.Windows.Forms.OpenFileDialog
-        Me.MenuAbout = New System.Windows.Forms.MenuStrip
+        Me.MenuMain = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.InsertPropertyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -67,14 +67,14 @@ Partial Public Class Main1
         Me.DisableRepairButtonInAddRemoveProgramsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OverrideTheEstimatedSizeOfTheInstallationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PreventInstallationFromAppearingInAddRemoveProgramsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SetURLForProgramsHomePageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetURLForProgramUpdateInformationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DisableModificationOfInstallationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DisableToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.InstallAdvertisedShortcutsAsStandardShortcutsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DisableRollbackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetInstallationLevelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.LogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SetActionsToLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetRootDriveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UseShortFilenameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EmulateRunningViaSetupExecutableToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -198,7 +198,7 @@ Partial Public Class Main1
         Me.GrpSource.SuspendLayout()
         Me.Pnltransform.SuspendLayout()
         CType(Me.DataTransform, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.MenuAbout.SuspendLayout()
+        Me.MenuMain.SuspendLayout()
         Me.pnldisplay.SuspendLayout()
         Me.grpdisplay.SuspendLayout()
         Me.grplogging.SuspendLayout()
@@ -569,14 +569,14 @@ Partial Public Class Main1
         Me.DlgTransform.SupportMultiDottedExtensions = True
         Me.DlgTransform.Title = "Select Transform File"
         '
-        'MenuAbout
+        'MenuMain
         '
-        Me.MenuAbout.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.InsertPropertyToolStripMenuItem, Me.AboutToolStripMenuItem})
-        Me.MenuAbout.Location = New System.Drawing.Point(0, 0)
-        Me.MenuAbout.Name = "MenuAbout"
-        Me.MenuAbout.Size = New System.Drawing.Size(498, 24)
-        Me.MenuAbout.TabIndex = 8
-        Me.MenuAbout.Text = "MenuStrip1"
+        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.InsertPropertyToolStripMenuItem, Me.AboutToolStripMenuItem})
+        Me.MenuMain.Location = New System.Drawing.Point(0, 0)
+        Me.MenuMain.Name = "MenuMain"
+        Me.MenuMain.Size = New System.Drawing.Size(498, 24)
+        Me.MenuMain.TabIndex = 8
+        Me.MenuMain.Text = "MenuStrip1"
         '
         'FileToolStripMenuItem
         '
@@ -601,7 +601,7 @@ Partial Public Class Main1
         '
         'CommonPropertyToolStripMenuItem
         '
-        Me.CommonPropertyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetInstallationDirectoryToolStripMenuItem, Me.ListFeaturesToBeInstalledLocallyToolStripMenuItem, Me.ListFeaturesToBeAdvertisedToolStripMenuItem, Me.ListFeaturesToBeInstalledInTheirDefaultConfigurationToolStripMenuItem, Me.ListFeaturesToRunFromSourceToolStripMenuItem, Me.ListFeaturesToBeRemovedToolStripMenuItem, Me.ListFeaturesToBeReinstalledToolStripMenuItem, Me.SetReinstallModeToolStripMenuItem, Me.ListComponentsIDsToBeInstalledLocallyToolStripMenuItem, Me.ListComponentIDsToRunFromSourceToolStripMenuItem, Me.ListFileKeysToBeInstalledLocallyToolStripMenuItem, Me.ListFileKeysToBeRunFromSourceToolStripMenuItem, Me.SetInitialActionAfterTheInstallerIsInitialToolStripMenuItem, Me.InstallForAllUsersToolStripMenuItem, Me.InstallForIndividualUserToolStripMenuItem, Me.SetURLForTheUpdateChannelToolStripMenuItem, Me.SetInstallationCommentsToolStripMenuItem, Me.SetInstallationContactToolStripMenuItem, Me.DisableRepairButtonInAddRemoveProgramsToolStripMenuItem, Me.OverrideTheEstimatedSizeOfTheInstallationToolStripMenuItem, Me.PreventInstallationFromAppearingInAddRemoveProgramsToolStripMenuItem, Me.SToolStripMenuItem, Me.SetURLForProgramUpdateInformationToolStripMenuItem, Me.DisableModificationOfInstallationToolStripMenuItem, Me.DisableToolStripMenuItem, Me.InstallAdvertisedShortcutsAsStandardShortcutsToolStripMenuItem, Me.DisableRollbackToolStripMenuItem, Me.SetInstallationLevelToolStripMenuItem, Me.LogToolStripMenuItem, Me.SetRootDriveToolStripMenuItem, Me.UseShortFilenameToolStripMenuItem, Me.EmulateRunningViaSetupExecutableToolStripMenuItem})
+        Me.CommonPropertyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetInstallationDirectoryToolStripMenuItem, Me.ListFeaturesToBeInstalledLocallyToolStripMenuItem, Me.ListFeaturesToBeAdvertisedToolStripMenuItem, Me.ListFeaturesToBeInstalledInTheirDefaultConfigurationToolStripMenuItem, Me.ListFeaturesToRunFromSourceToolStripMenuItem, Me.ListFeaturesToBeRemovedToolStripMenuItem, Me.ListFeaturesToBeReinstalledToolStripMenuItem, Me.SetReinstallModeToolStripMenuItem, Me.ListComponentsIDsToBeInstalledLocallyToolStripMenuItem, Me.ListComponentIDsToRunFromSourceToolStripMenuItem, Me.ListFileKeysToBeInstalledLocallyToolStripMenuItem, Me.ListFileKeysToBeRunFromSourceToolStripMenuItem, Me.SetInitialActionAfterTheInstallerIsInitialToolStripMenuItem, Me.InstallForAllUsersToolStripMenuItem, Me.InstallForIndividualUserToolStripMenuItem, Me.SetURLForTheUpdateChannelToolStripMenuItem, Me.SetInstallationCommentsToolStripMenuItem, Me.SetInstallationContactToolStripMenuItem, Me.DisableRepairButtonInAddRemoveProgramsToolStripMenuItem, Me.OverrideTheEstimatedSizeOfTheInstallationToolStripMenuItem, Me.PreventInstallationFromAppearingInAddRemoveProgramsToolStripMenuItem, Me.SetURLForProgramsHomePageToolStripMenuItem, Me.SetURLForProgramUpdateInformationToolStripMenuItem, Me.DisableModificationOfInstallationToolStripMenuItem, Me.DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem, Me.InstallAdvertisedShortcutsAsStandardShortcutsToolStripMenuItem, Me.DisableRollbackToolStripMenuItem, Me.SetInstallationLevelToolStripMenuItem, Me.SetActionsToLogToolStripMenuItem, Me.SetRootDriveToolStripMenuItem, Me.UseShortFilenameToolStripMenuItem, Me.EmulateRunningViaSetupExecutableToolStripMenuItem})
         Me.CommonPropertyToolStripMenuItem.Name = "CommonPropertyToolStripMenuItem"
         Me.CommonPropertyToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
         Me.CommonPropertyToolStripMenuItem.Text = "&Common property"
@@ -732,11 +732,11 @@ Partial Public Class Main1
         Me.PreventInstallationFromAppearingInAddRemoveProgramsToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
         Me.PreventInstallationFromAppearingInAddRemoveProgramsToolStripMenuItem.Text = "Prevent installation from appearing in Add/Remove Programs"
         '
-        'SToolStripMenuItem
+        'SetURLForProgramsHomePageToolStripMenuItem
         '
-        Me.SToolStripMenuItem.Name = "SToolStripMenuItem"
-        Me.SToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
-        Me.SToolStripMenuItem.Text = "Set URL for program's home page"
+        Me.SetURLForProgramsHomePageToolStripMenuItem.Name = "SetURLForProgramsHomePageToolStripMenuItem"
+        Me.SetURLForProgramsHomePageToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
+        Me.SetURLForProgramsHomePageToolStripMenuItem.Text = "Set URL for program's home page"
         '
         'SetURLForProgramUpdateInformationToolStripMenuItem
         '
@@ -750,11 +750,11 @@ Partial Public Class Main1
         Me.DisableModificationOfInstallationToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
         Me.DisableModificationOfInstallationToolStripMenuItem.Text = "Disable modify button in Add/Remove Programs"
         '
-        'DisableToolStripMenuItem
+        'DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem
         '
-        Me.DisableToolStripMenuItem.Name = "DisableToolStripMenuItem"
-        Me.DisableToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
-        Me.DisableToolStripMenuItem.Text = "Disable remove button in Add/Remove Programs"
+        Me.DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem.Name = "DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem"
+        Me.DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
+        Me.DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem.Text = "Disable remove button in Add/Remove Programs"
         '
         'InstallAdvertisedShortcutsAsStandardShortcutsToolStripMenuItem
         '
@@ -774,11 +774,11 @@ Partial Public Class Main1
         Me.SetInstallationLevelToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
         Me.SetInstallationLevelToolStripMenuItem.Text = "Set installation level"
         '
-        'LogToolStripMenuItem
+        'SetActionsToLogToolStripMenuItem
         '
-        Me.LogToolStripMenuItem.Name = "LogToolStripMenuItem"
-        Me.LogToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
-        Me.LogToolStripMenuItem.Text = "Set actions to log"
+        Me.SetActionsToLogToolStripMenuItem.Name = "SetActionsToLogToolStripMenuItem"
+        Me.SetActionsToLogToolStripMenuItem.Size = New System.Drawing.Size(377, 22)
+        Me.SetActionsToLogToolStripMenuItem.Text = "Set actions to log"
         '
         'SetRootDriveToolStripMenuItem
         '
@@ -1999,7 +1999,7 @@ Partial Public Class Main1
         Me.AutoSize = True
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.ClientSize = New System.Drawing.Size(498, 319)
-        Me.Controls.Add(Me.MenuAbout)
+        Me.Controls.Add(Me.MenuMain)
         Me.Controls.Add(Me.pnlfinish)
         Me.Controls.Add(Me.pnladditionalupdates)
         Me.Controls.Add(Me.PnlMode)
@@ -2025,8 +2025,8 @@ Partial Public Class Main1
         Me.Pnltransform.ResumeLayout(False)
         Me.Pnltransform.PerformLayout()
         CType(Me.DataTransform, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.MenuAbout.ResumeLayout(False)
-        Me.MenuAbout.PerformLayout()
+        Me.MenuMain.ResumeLayout(False)
+        Me.MenuMain.PerformLayout()
         Me.pnldisplay.ResumeLayout(False)
         Me.grpdisplay.ResumeLayout(False)
         Me.grpdisplay.PerformLayout()

@@ -251,7 +251,7 @@ Partial Public Class Main1
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUp.Click
+    Private Sub BtnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUp.Click
         ' Moves the current row up. InsertCopy places a new row above it, which pushes the current
         ' row's index up by one. So "- 2" reaches the new row, and after the cell moves, "+ 2"
         ' reaches the original row to be removed.

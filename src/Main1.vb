@@ -10,14 +10,14 @@ Partial Public Class Main1
     Friend WithEvents SetInstallationContactToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OverrideTheEstimatedSizeOfTheInstallationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PreventInstallationFromAppearingInAddRemoveProgramsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetURLForProgramsHomePageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetURLForProgramUpdateInformationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DisableModificationOfInstallationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DisableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InstallAdvertisedShortcutsAsStandardShortcutsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DisableRollbackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetInstallationLevelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetActionsToLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetRootDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UseShortFilenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EmulateRunningViaSetupExecutableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
