@@ -246,12 +246,12 @@ Partial Public Class Main1
     ''' This appends a new row and fills the name and value cells of the last row. Names are not
     ''' checked against existing rows, so choosing the same preset twice adds a duplicate row.
     ''' </summary>
-    Private Sub Addmenutotable(ByVal value1 As String, ByVal value2 As String)
+    Private Sub Addmenutotable(ByVal propertyname As String, ByVal propertyvalue As String)
         Propertytable.Rows.Add()
         ' The remove button is enabled because at least one row now exists.
         BtnPropertyRemove.Enabled = True
-        Propertytable.Item(0, Propertytable.Rows.Count() - 1).Value = value1
-        Propertytable.Item(1, Propertytable.Rows.Count() - 1).Value = value2
+        Propertytable.Item(0, Propertytable.Rows.Count() - 1).Value = propertyname
+        Propertytable.Item(1, Propertytable.Rows.Count() - 1).Value = propertyvalue
     End Sub
 
     Private Sub ListFeaturesToBeAdvertisedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListFeaturesToBeAdvertisedToolStripMenuItem.Click

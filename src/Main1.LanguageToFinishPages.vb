@@ -315,8 +315,8 @@ Partial Public Class Main1
     End Sub
     Private Sub checkupdate()
         ' LCase makes ".MSP" pass too.
-        Dim checked As String = LCase(txtupdate.Text.Substring(txtupdate.Text.Length - 4))
-        If checked = ".msp" Then
+        Dim filetype As String = LCase(txtupdate.Text.Substring(txtupdate.Text.Length - 4))
+        If filetype = ".msp" Then
             btnupdateadd.Enabled = True
         Else
             btnupdateadd.Enabled = False
@@ -331,8 +331,8 @@ Partial Public Class Main1
             'do nothing
         End Try
         If dlgupdate.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim checked As String = LCase(dlgupdate.FileName.Substring(dlgupdate.FileName.Length - 4))
-            If checked = ".msp" Then
+            Dim filetype As String = LCase(dlgupdate.FileName.Substring(dlgupdate.FileName.Length - 4))
+            If filetype = ".msp" Then
                 btnupdateadd.Enabled = True
                 ' Setting the text also raises txtupdate_TextChanged, which runs the same .msp
                 ' check again.
@@ -415,8 +415,8 @@ Partial Public Class Main1
     End Sub
 
     Private Sub checkoriginalmsi()
-        Dim checked As String = LCase(txtoriginalmsi.Text.Substring(txtoriginalmsi.Text.Length - 4))
-        If checked = ".msi" Then
+        Dim filetype As String = LCase(txtoriginalmsi.Text.Substring(txtoriginalmsi.Text.Length - 4))
+        If filetype = ".msi" Then
             BtnNext11.Enabled = True
         Else
             BtnNext11.Enabled = False
@@ -430,8 +430,8 @@ Partial Public Class Main1
             'do Nothing
         End Try
         If dlgoriginalmsi.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim checked As String = LCase(dlgoriginalmsi.FileName.Substring(dlgoriginalmsi.FileName.Length - 4))
-            If checked = ".msi" Then
+            Dim filetype As String = LCase(dlgoriginalmsi.FileName.Substring(dlgoriginalmsi.FileName.Length - 4))
+            If filetype = ".msi" Then
                 txtoriginalmsi.Text = dlgoriginalmsi.FileName
                 BtnNext11.Enabled = True
             Else
@@ -566,19 +566,18 @@ Partial Public Class Main1
         ' Nothing is added when RadioUse is checked. The menu is left as the caller cleared it.
         If Not RadioUse.Checked = True Then
             Dim oFileInfo As New System.IO.FileInfo(txtfilename.Text)
-            ' This local msi hides the Shared msi field inside this method.
-            Dim msi As Object
-            Dim sum As Object
+            Dim installer As Object
+            Dim database As Object
             Dim rec As Object
             Dim view As Object
-            ' A patch has no Property table, so only an .msi package (Main1.msi) is read.
-            If oFileInfo.Exists And Main1.msi Then
+            ' A patch has no Property table, so only an .msi package (msi is True) is read.
+            If oFileInfo.Exists And msi Then
                 InstallationPropertyToolStripMenuItem.Enabled = True
-                msi = CreateObject("WindowsInstaller.Installer")
+                installer = CreateObject("WindowsInstaller.Installer")
                 ' Mode 0 opens the database read-only, so reading the Property table never changes
                 ' the package.
-                sum = msi.OpenDatabase(txtfilename.Text, 0)
-                view = sum.OpenView("SELECT `Property` FROM `Property`")
+                database = installer.OpenDatabase(txtfilename.Text, 0)
+                view = database.OpenView("SELECT `Property` FROM `Property`")
                 view.Execute()
                 ' The loop has no normal exit. Fetch returns Nothing after the last row, reading
                 ' stringdata from Nothing throws, and the Catch ends the loop. Any other COM error

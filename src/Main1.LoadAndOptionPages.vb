@@ -42,7 +42,6 @@ Partial Public Class Main1
     End Sub
 
     Private Sub populateproducts()
-        Dim strTempVar As String
         Dim objwmiService, colitems, objitem
         Dim strcomputer As String = "."
         ' "." addresses the local computer. Win32_Product lists the products registered with
@@ -50,8 +49,7 @@ Partial Public Class Main1
         objwmiService = GetObject("winmgmts:\\" & strcomputer & "\root\cimv2")
         colitems = objwmiService.ExecQuery("Select Caption from Win32_Product")
         For Each objitem In colitems
-            strTempVar = objitem.caption
-            ComboProducts.Items.Add(strTempVar)
+            ComboProducts.Items.Add(objitem.caption)
         Next
         ' The first product found is preselected, when one is found.
         If ComboProducts.Items.Count > 0 Then ComboProducts.Text = ComboProducts.Items.Item(0)
@@ -85,11 +83,11 @@ Partial Public Class Main1
         Catch ex As Exception
         End Try
         If DlgTransform.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim temp As String
+            Dim filetype As String
             ' Only the last four characters are compared, lower-cased, so ".MST" is accepted as
             ' well.
-            temp = LCase(DlgTransform.FileName.Substring(DlgTransform.FileName.Length - 4))
-            If temp = ".mst" Then
+            filetype = LCase(DlgTransform.FileName.Substring(DlgTransform.FileName.Length - 4))
+            If filetype = ".mst" Then
                 Me.BtnAdd.Enabled = True
                 Me.txttransform.Text = DlgTransform.FileName
             Else
@@ -119,8 +117,8 @@ Partial Public Class Main1
     End Sub
 
     Private Sub AboutWindowsInstallerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutWindowsInstallerToolStripMenuItem.Click
-        ' Window style 1 is normal with focus. "/h" shows the msiexec help.
-        Shell("msiexec.exe /h", 1)
+        ' "/h" shows the msiexec help.
+        Shell("msiexec.exe /h", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub BtnNext2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNext2.Click
@@ -233,9 +231,9 @@ Partial Public Class Main1
     End Sub
 
     Private Sub checktransform()
-        Dim temp As String
-        temp = LCase(txttransform.Text.Substring(txttransform.Text.Length - 4))
-        If temp = ".mst" Then
+        Dim filetype As String
+        filetype = LCase(txttransform.Text.Substring(txttransform.Text.Length - 4))
+        If filetype = ".mst" Then
             BtnAdd.Enabled = True
         Else
             BtnAdd.Enabled = False
