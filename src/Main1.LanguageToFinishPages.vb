@@ -9,27 +9,27 @@ Partial Public Class Main1
     ''' </summary>
     Private Sub CheckProperties()
         Dim c As Integer = -1
-        Dim properties As String = ""
+        Dim propertynames As String = ""
         Dim x As Integer
-        Dim p As String
+        Dim character As String
         propertiesvalid = True
         For x = 0 To Propertytable.Rows.Count - 1
             ' Only the names (column 0) are joined for the character check. Values are only tested
             ' for being empty.
-            properties = properties & Propertytable.Item(0, x).Value
+            propertynames = propertynames & Propertytable.Item(0, x).Value
             If Propertytable.Item(0, x).Value = "" Or Propertytable.Item(1, x).Value = "" Then
                 MsgBox("Properties cannot be NULL or have a NULL value", MsgBoxStyle.Exclamation, "Windows Installer Command Builder")
                 propertiesvalid = False
                 Exit Sub
             End If
         Next
-        ' With no rows, properties is "" and Len - 1 is -1, which equals c's start value, so the
-        ' loop never runs and the table counts as valid.
-        While Not c = Len(properties) - 1
+        ' With no rows, propertynames is "" and Len - 1 is -1, which equals c's start value, so
+        ' the loop never runs and the table counts as valid.
+        While Not c = Len(propertynames) - 1
             c = c + 1
             ' UCase makes lower-case letters pass the A-Z cases below.
-            p = UCase(properties.Substring(c, 1))
-            Select Case p
+            character = UCase(propertynames.Substring(c, 1))
+            Select Case character
                 Case "A"
                 Case "B"
                 Case "C"
