@@ -335,7 +335,7 @@ Partial Public Class Main1
         Addmenutotable("ARPSYSTEMCOMPONENT", "1")
     End Sub
 
-    Private Sub SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetURLForProgramsHomePageToolStripMenuItem.Click
+    Private Sub SetURLForProgramsHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetURLForProgramsHomePageToolStripMenuItem.Click
         Addmenutotable("ARPURLINFOABOUT", "HTTP://www.sample-site.example")
     End Sub
 
@@ -347,7 +347,7 @@ Partial Public Class Main1
         Addmenutotable("ARPNOMODIFY", "1")
     End Sub
 
-    Private Sub DisableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem.Click
+    Private Sub DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableRemoveButtonInAddRemoveProgramsToolStripMenuItem.Click
         Addmenutotable("ARPNOREMOVE", "1")
     End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class Main1
         Addmenutotable("INSTALLLEVEL", "100")
     End Sub
 
-    Private Sub LogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetActionsToLogToolStripMenuItem.Click
+    Private Sub SetActionsToLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetActionsToLogToolStripMenuItem.Click
         Addmenutotable("LOGACTION", "CreateFolders;InstallFiles")
     End Sub
 
